@@ -43,6 +43,53 @@ Partial Public Class Form1
     End Sub
 
 
+    Private Sub ResetToDefaultToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetToDefaultToolStripMenuItem.Click
+        ' Every option goes back to the value it was designed with (recorded by LoadLastState).
+        ComboBoxConvertTo.Text = DFLT_ComboBoxConvertTo
+        TxtOutputFolder.Text = DFLT_TxtOutputFolder
+        TxtScale.Text = DFLT_TxtScale
+        Txtbarcodeclr.BackColor = DFLT_Txtbarcodeclr
+        ChkBoxShowText.Checked = DFLT_ChkBoxShowText
+        CheckBoxShowBorder.Checked = DFLT_CheckBoxShowBorder
+        ChkBoxIncludechk.Checked = DFLT_ChkBoxIncludechk
+        TxtTopMargin.Text = DFLT_TxtTopMargin
+        TxtBottomMargin.Text = DFLT_TxtBottomMargin
+        TxtLeftMargin.Text = DFLT_TxtLeftMargin
+        TxtRightMargin.Text = DFLT_TxtRightMargin
+        TxtFontSize.Text = DFLT_TxtFontSize
+        Txtfontclr.BackColor = DFLT_Txtfontclr
+        CmbFontStyle.Text = DFLT_CmbFontStyle
+        TxtFntTopOfset.Text = DFLT_TxtFntTopOfset
+        CmbTxtAlign.Text = DFLT_CmbTxtAlign
+        ChkBoxInclChkDiginText.Checked = DFLT_ChkBoxInclChkDiginText
+        Txtbgcolor.BackColor = DFLT_Txtbgcolor
+        TxtBorderWidth.Text = DFLT_TxtBorderWidth
+        Txtborderclr.BackColor = DFLT_Txtborderclr
+        TxtLeftPad.Text = DFLT_TxtLeftPad
+        TxtRightPad.Text = DFLT_TxtRightPad
+        TxtTopPad.Text = DFLT_TxtTopPad
+        TxtBtmPad.Text = DFLT_TxtBtmPad
+        ChkBoxMultiCodesPerRow.Checked = DFLT_ChkBoxMultiCodesPerRow
+        TxtTopSpacingBcode.Text = DFLT_TxtTopSpacingBcode
+        TxtLeftSpacingBcode.Text = DFLT_TxtLeftSpacingBcode
+    End Sub
+
+    Private Sub ActivateFullLicenseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActivateFullLicenseToolStripMenuItem.Click
+        ActivationMenu.ShowDialog()
+    End Sub
+
+    Private Sub AboutBarcodeGeneratorToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutBarcodeGeneratorToolStripMenuItem1.Click
+        About.ShowDialog()
+    End Sub
+
+    ' Help Topics: the menu item's name says About, and it shows the same dialog.
+    Private Sub AboutBarcodeGeneratorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutBarcodeGeneratorToolStripMenuItem.Click
+        About.ShowDialog()
+    End Sub
+
+    Private Sub WaterMark()
+        MessageBox.Show("Barcode Generator version " & VERSION, "Barcode Generator")
+    End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 

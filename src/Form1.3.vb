@@ -112,6 +112,100 @@ Partial Public Class Form1
         SaveLastState()
     End Sub
 
+    ''' <summary>
+    ''' Records the designed value of each option control in its DFLT_ field, then puts the
+    ''' options saved at the last close into the controls. TxtLength and TxtWidth belong to the
+    ''' licence, not to the options.
+    ''' </summary>
+    Private Sub LoadLastState()
+        DFLT_ComboBoxConvertTo = ComboBoxConvertTo.Text
+        DFLT_TxtOutputFolder = TxtOutputFolder.Text
+        DFLT_TxtScale = TxtScale.Text
+        DFLT_Txtbarcodeclr = Txtbarcodeclr.BackColor
+        DFLT_ChkBoxShowText = ChkBoxShowText.Checked
+        DFLT_CheckBoxShowBorder = CheckBoxShowBorder.Checked
+        DFLT_ChkBoxIncludechk = ChkBoxIncludechk.Checked
+        DFLT_TxtTopMargin = TxtTopMargin.Text
+        DFLT_TxtBottomMargin = TxtBottomMargin.Text
+        DFLT_TxtLeftMargin = TxtLeftMargin.Text
+        DFLT_TxtRightMargin = TxtRightMargin.Text
+        DFLT_TxtFontSize = TxtFontSize.Text
+        DFLT_Txtfontclr = Txtfontclr.BackColor
+        DFLT_CmbFontStyle = CmbFontStyle.Text
+        DFLT_TxtFntTopOfset = TxtFntTopOfset.Text
+        DFLT_CmbTxtAlign = CmbTxtAlign.Text
+        DFLT_ChkBoxInclChkDiginText = ChkBoxInclChkDiginText.Checked
+        DFLT_Txtbgcolor = Txtbgcolor.BackColor
+        DFLT_TxtBorderWidth = TxtBorderWidth.Text
+        DFLT_Txtborderclr = Txtborderclr.BackColor
+        DFLT_TxtLeftPad = TxtLeftPad.Text
+        DFLT_TxtRightPad = TxtRightPad.Text
+        DFLT_TxtTopPad = TxtTopPad.Text
+        DFLT_TxtBtmPad = TxtBtmPad.Text
+        DFLT_ChkBoxMultiCodesPerRow = ChkBoxMultiCodesPerRow.Checked
+        DFLT_TxtTopSpacingBcode = TxtTopSpacingBcode.Text
+        DFLT_TxtLeftSpacingBcode = TxtLeftSpacingBcode.Text
+
+        ComboBoxConvertTo.Text = My.Settings.ComboBoxConvertTo
+        TxtOutputFolder.Text = My.Settings.TxtOutputFolder
+        TxtScale.Text = My.Settings.TxtScale
+        Txtbarcodeclr.BackColor = My.Settings.Txtbarcodeclr
+        ChkBoxShowText.Checked = My.Settings.ChkBoxShowText
+        CheckBoxShowBorder.Checked = My.Settings.CheckBoxShowBorder
+        ChkBoxIncludechk.Checked = My.Settings.ChkBoxIncludechk
+        TxtTopMargin.Text = My.Settings.TxtTopMargin
+        TxtBottomMargin.Text = My.Settings.TxtBottomMargin
+        TxtLeftMargin.Text = My.Settings.TxtLeftMargin
+        TxtRightMargin.Text = My.Settings.TxtRightMargin
+        TxtFontSize.Text = My.Settings.TxtFontSize
+        Txtfontclr.BackColor = My.Settings.Txtfontclr
+        CmbFontStyle.Text = My.Settings.CmbFontStyle
+        TxtFntTopOfset.Text = My.Settings.TxtFntTopOfset
+        CmbTxtAlign.Text = My.Settings.CmbTxtAlign
+        ChkBoxInclChkDiginText.Checked = My.Settings.ChkBoxInclChkDiginText
+        Txtbgcolor.BackColor = My.Settings.Txtbgcolor
+        TxtBorderWidth.Text = My.Settings.TxtBorderWidth
+        Txtborderclr.BackColor = My.Settings.Txtborderclr
+        TxtLeftPad.Text = My.Settings.TxtLeftPad
+        TxtRightPad.Text = My.Settings.TxtRightPad
+        TxtTopPad.Text = My.Settings.TxtTopPad
+        TxtBtmPad.Text = My.Settings.TxtBtmPad
+        ChkBoxMultiCodesPerRow.Checked = My.Settings.ChkBoxMultiCodesPerRow
+        TxtTopSpacingBcode.Text = My.Settings.TxtTopSpacingBcode
+        TxtLeftSpacingBcode.Text = My.Settings.TxtLeftSpacingBcode
+    End Sub
+
+    Private Sub SaveLastState()
+        My.Settings.ComboBoxConvertTo = ComboBoxConvertTo.Text
+        My.Settings.TxtOutputFolder = TxtOutputFolder.Text
+        My.Settings.TxtScale = TxtScale.Text
+        My.Settings.Txtbarcodeclr = Txtbarcodeclr.BackColor
+        My.Settings.ChkBoxShowText = ChkBoxShowText.Checked
+        My.Settings.CheckBoxShowBorder = CheckBoxShowBorder.Checked
+        My.Settings.ChkBoxIncludechk = ChkBoxIncludechk.Checked
+        My.Settings.TxtTopMargin = TxtTopMargin.Text
+        My.Settings.TxtBottomMargin = TxtBottomMargin.Text
+        My.Settings.TxtLeftMargin = TxtLeftMargin.Text
+        My.Settings.TxtRightMargin = TxtRightMargin.Text
+        My.Settings.TxtFontSize = TxtFontSize.Text
+        My.Settings.Txtfontclr = Txtfontclr.BackColor
+        My.Settings.CmbFontStyle = CmbFontStyle.Text
+        My.Settings.TxtFntTopOfset = TxtFntTopOfset.Text
+        My.Settings.CmbTxtAlign = CmbTxtAlign.Text
+        My.Settings.ChkBoxInclChkDiginText = ChkBoxInclChkDiginText.Checked
+        My.Settings.Txtbgcolor = Txtbgcolor.BackColor
+        My.Settings.TxtBorderWidth = TxtBorderWidth.Text
+        My.Settings.Txtborderclr = Txtborderclr.BackColor
+        My.Settings.TxtLeftPad = TxtLeftPad.Text
+        My.Settings.TxtRightPad = TxtRightPad.Text
+        My.Settings.TxtTopPad = TxtTopPad.Text
+        My.Settings.TxtBtmPad = TxtBtmPad.Text
+        My.Settings.ChkBoxMultiCodesPerRow = ChkBoxMultiCodesPerRow.Checked
+        My.Settings.TxtTopSpacingBcode = TxtTopSpacingBcode.Text
+        My.Settings.TxtLeftSpacingBcode = TxtLeftSpacingBcode.Text
+        My.Settings.Save()
+    End Sub
+
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadLastState()
         Me.Width = ORIG_WIDTH

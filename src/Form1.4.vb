@@ -578,6 +578,27 @@ Partial Public Class Form1
 
     End Function
 
+    Public Function GenerateRandomNumericString(ByVal lenStr As Integer) As String
+        Dim digits As String() = {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9"}
+        Return GenerateRandomFromArray(digits, lenStr)
+    End Function
+
+    ''' <summary>
+    ''' Joins count items, each picked at random from values. Example: {"^103", "^104", "^105"}
+    ''' and 1 give one of the three.
+    ''' </summary>
+    Public Function GenerateRandomFromArray(ByVal values As String(), ByVal count As Integer, Optional ByVal upper As Boolean = False) As String
+        Dim Str = New Text.StringBuilder
+        For i As Integer = 1 To count
+            Str.Append(values(Rnd_Numeric(0, values.Length - 1)))
+        Next
+        If (upper = True) Then
+            Return Str.ToString.ToUpper
+        Else
+            Return Str.ToString
+        End If
+    End Function
+
 
 
 End Class
