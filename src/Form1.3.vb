@@ -688,7 +688,7 @@ Partial Public Class Form1
                 ' is only written here if codes remain, because the showpage after the loop closes
                 ' the last page.
                 If current_y < 0 + b_margin Then
-                    current_y = page_height - t_margin - total_encode_height * scale_x
+                    current_y = page_height - t_margin - total_encode_height
                     If (i < selected_code_length) Then
 
                         pdffoldercmd = pdffoldercmd & "showpage()" & vbNewLine & font_cmd

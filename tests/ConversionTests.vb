@@ -4,9 +4,13 @@ Public Class ConversionTests
         Return Path.Combine(form.TxtOutputFolder.Text, form.TxtOutputFile.Text & ending)
     End Function
 
-    ''' <summary>Counts the pages of a PDF that Ghostscript's pdfwrite wrote.</summary>
-    Private Shared Function Pages(ByVal pdf As String) As Integer
-        Return Text.RegularExpressions.Regex.Matches(File.ReadAllText(pdf), "/Type\s*/Page[^s]").Count
+    ''' <summary>The top of what each page of a PDF draws, in points, as Ghostscript's bbox device measures it.</summary>
+    Private Shared Function PageTops(ByVal pdf As String) As Double()
+        Dim gs As Process = Process.Start(New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=bbox """ & pdf & """") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Dim boxes As String = gs.StandardError.ReadToEnd()
+        gs.WaitForExit()
+        Return Text.RegularExpressions.Regex.Matches(boxes, "%%HiResBoundingBox: \S+ \S+ \S+ (\S+)").Cast(Of Text.RegularExpressions.Match)().
+            Select(Function(box) Double.Parse(box.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)).ToArray()
     End Function
 
     <Fact>
@@ -17,7 +21,7 @@ Public Class ConversionTests
         form.TabInput.SelectedIndex = 0
         form.Button10.PerformClick()
 
-        Assert.Equal(1, Pages(Output(form, ".pdf")))
+        Assert.Single(PageTops(Output(form, ".pdf")))
         Assert.Equal("ABC123", form.TxtBoxValidCodes.Text.Trim())
         Assert.Equal("abc", form.TxtBoxInvalidCode.Text.Trim())
         Assert.True(form.LabelWarning.Visible)
@@ -25,6 +29,8 @@ Public Class ConversionTests
         Assert.Contains("Number Converted.. 1", form.lblstatus.Text)
         Assert.Contains("Number Rejected..  1", form.lblstatus.Text)
         Assert.Equal({Output(form, ".pdf")}, Directory.GetFiles(form.TxtOutputFolder.Text))
+        Assert.True(form.GroupBoxConvLog.Visible)
+        Assert.Equal(form.MaximumSize.Width, form.Width)
         form.Close()
     End Sub
 
@@ -40,7 +46,7 @@ Public Class ConversionTests
         Assert.Equal(3, codes.Length)
         Assert.All(codes, Sub(code) Assert.Matches("^[A-Z0-9]{7}$", code))
         Assert.Equal(codes, form.TxtBoxValidCodes.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(code) code.Trim()))
-        Assert.Equal(1, Pages(Output(form, ".pdf")))
+        Assert.Single(PageTops(Output(form, ".pdf")))
         form.Close()
     End Sub
 
@@ -54,7 +60,7 @@ Public Class ConversionTests
         form.TabInput.SelectedIndex = 2
         form.Button10.PerformClick()
 
-        Assert.Equal(1, Pages(Output(form, ".pdf")))
+        Assert.Single(PageTops(Output(form, ".pdf")))
         Assert.Equal({"ABC123", "XYZ"}, File.ReadAllLines(Output(form, "_converted.txt")))
         Assert.Equal({"abc"}, File.ReadAllLines(Output(form, "_convert_error.txt")))
         Assert.Contains(form.TxtOutputFile.Text & "_converted.txt", form.SucessFile.Text)
@@ -80,17 +86,48 @@ Public Class ConversionTests
     End Sub
 
     <Fact>
-    Public Sub CodesThatFillAPageGoOnTheNextOne()
+    Public Sub CodesThatFillAPageGoOnTheNextOneAtTheSamePlace()
         Dim form As Form1 = Started()
         form.ComboBoxConvertTo.Text = "Code 39"
+        form.TxtScale.Text = "50"
         form.ChkBoxMultiCodesPerRow.Checked = False
-        ' One code a row: a 72 pt code with 10 pt of text takes 92 pt, so eight rows fill a page.
-        form.TxtBoxManBarcodesInput.Text = String.Join(Environment.NewLine, Enumerable.Range(1, 9).Select(Function(i) "CODE" & i))
+        ' One code a row: at 50% a 72 pt code with 10 pt of text and 10 pt below takes 46 pt, and
+        ' 7.2 pt between rows, so a page holds 14 rows.
+        form.TxtBoxManBarcodesInput.Text = String.Join(Environment.NewLine, Enumerable.Range(1, 15).Select(Function(i) "CODE" & i))
         form.TabInput.SelectedIndex = 0
         form.Button10.PerformClick()
 
-        Assert.Equal(9, form.TxtBoxValidCodes.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Length)
-        Assert.Equal(2, Pages(Output(form, ".pdf")))
+        Dim tops() As Double = PageTops(Output(form, ".pdf"))
+        Assert.Equal(2, tops.Length)
+        Assert.InRange(tops(1), tops(0) - 0.01, tops(0) + 0.01)
+        Assert.True(tops(0) <= 792 - 7.2)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EveryTypeConvertsACodeItAccepts()
+        Dim samples As New Dictionary(Of String, String) From {
+            {"Australia Post", "5956439111ABA"}, {"Aztec Code", "aB3xY9z"}, {"Codabar", "A0123456B"}, {"Code 11", "0123456"},
+            {"Code 25", "0123456"}, {"Code 39", "ABC1234"}, {"Code 93", "ABC1234"}, {"Code 128", "Count1234"},
+            {"Data Matrix 10x10", "a"}, {"Data Matrix 12x12", "abc"}, {"Data Matrix 14x14", "abcdef"}, {"Data Matrix 16x16", "abcdefghij"},
+            {"Data Matrix 8x18", "abc"}, {"Data Matrix 8x32", "abcdefgh"}, {"EAN-13", "977147396801"}, {"EAN-8", "9031101"},
+            {"EAN-2", "05"}, {"EAN-5", "90200"}, {"RSS-14", "(01)24012345678905"}, {"RSS Limited", "(01)15012345678907"},
+            {"RSS Expanded", "(01)95012345678903"}, {"Interleaved 2 of 5", "24012345678905"}, {"ISBN", "978-1-56581-231-4 52250"},
+            {"Japan Post", "6540123789-A-K-Z"}, {"KIX", "1231FZ13XHS"}, {"MaxiCode", "THIS IS MAXICODE"}, {"MSI", "01234"},
+            {"USPS OneCode", "01234567094987654321012345678"}, {"PDF417", "This is PDF417"}, {"Pharmacode", "117480"},
+            {"Plessey", "01234ABC"}, {"POSTNET", "01234"}, {"QR Code", "This is QR Code"}, {"Royal Mail", "LE28HS9Z"},
+            {"UPC-A", "416000336108"}, {"UPC-E", "0012345"}}
+        Dim form As Form1 = Started()
+        Assert.Equal(samples.Keys, form.ComboBoxConvertTo.Items.Cast(Of String)())
+
+        Dim rejected As New List(Of String)
+        For Each sample In samples
+            form.ComboBoxConvertTo.Text = sample.Key
+            form.TxtBoxManBarcodesInput.Text = sample.Value
+            form.Button10.PerformClick()
+            If form.TxtBoxValidCodes.Text.Trim() <> sample.Value Then rejected.Add(sample.Key)
+        Next
+        Assert.Empty(rejected)
         form.Close()
     End Sub
 

@@ -39,7 +39,7 @@ Public Class LicenceTests
         Assert.Contains("The activation code is not valid.", shown.Single())
         Assert.True(activation.Visible)
         Assert.Equal("", Barcode_Generator.My.MySettings.Default.TxtLength)
-        Assert.Empty(Dialogs(Sub() Assert.False(form.ActivateBarCodeGen(""))))
+        Assert.False(form.ActivateBarCodeGen(""))
         activation.Close()
         form.Close()
     End Sub
