@@ -592,11 +592,7 @@ Partial Public Class Form1
         For i As Integer = 1 To count
             Str.Append(values(Rnd_Numeric(0, values.Length - 1)))
         Next
-        If (upper = True) Then
-            Return Str.ToString.ToUpper
-        Else
-            Return Str.ToString
-        End If
+        Return If(upper, Str.ToString.ToUpper, Str.ToString)
     End Function
 
 

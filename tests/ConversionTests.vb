@@ -133,8 +133,8 @@ Public Class ConversionTests
 
     <Fact>
     Public Sub OpenOutputFolderAsksExplorerForTheFolder()
-        Dim log As String = ExplorerLog()
         Dim form As Form1 = Started()
+        Dim log As String = ExplorerLog()
         form.TxtBoxManBarcodesInput.Text = "ABC123"
         form.Button10.PerformClick()
         form.OpenPDF.PerformClick()

@@ -55,8 +55,8 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub AboutAndHelpTopicsShowAboutWhoseLinkReachesExplorer()
-        Dim log As String = ExplorerLog()
         Dim form As Form1 = Started()
+        Dim log As String = ExplorerLog()
         Dim shown As List(Of String) = Dialogs(Sub()
                                                    form.AboutBarcodeGeneratorToolStripMenuItem1.PerformClick()
                                                    form.AboutBarcodeGeneratorToolStripMenuItem.PerformClick()
