@@ -45,11 +45,17 @@ Public Class LicenceTests
     End Sub
 
     <Fact>
-    Public Sub ActivateFullLicenseShowsTheActivationDialog()
+    Public Sub ActivateFullLicenseAndBuyLicenseShowTheActivationDialog()
         Dim form As Form1 = Started()
-        Dim shown As List(Of String) = Dialogs(AddressOf form.ActivateFullLicenseToolStripMenuItem.PerformClick)
+        Dim buy As New BuyLicense()
+        buy.Show()
+        Dim shown As List(Of String) = Dialogs(Sub()
+                                                   form.ActivateFullLicenseToolStripMenuItem.PerformClick()
+                                                   buy.Button1.PerformClick()
+                                               End Sub)
 
-        Assert.Equal("ActivationMenu", shown.Single().Split(":"c)(0))
+        Assert.Equal({"ActivationMenu", "ActivationMenu"}, shown.Select(Function(text) text.Split(":"c)(0)))
+        buy.Close()
         form.Close()
     End Sub
 
