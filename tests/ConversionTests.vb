@@ -13,6 +13,16 @@ Public Class ConversionTests
             Select(Function(box) Double.Parse(box.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)).ToArray()
     End Function
 
+    ''' <summary>Converts the lines given, as Code 39, from a text file on the file tab.</summary>
+    Private Shared Sub ConvertFileOf(ByVal form As Form1, ByVal ParamArray lines() As String)
+        Dim codes As String = Path.Combine(NewFolder(), "codes.txt")
+        File.WriteAllText(codes, String.Join(vbLf, lines) & vbLf)
+        form.ComboBoxConvertTo.Text = "Code 39"
+        form.TxtFileToConvert.Text = codes
+        form.TabInput.SelectedIndex = 2
+        form.Button10.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub TypedCodesGiveThePdfAndTheValidAndRejectedLists()
         Dim form As Form1 = Started()
@@ -53,12 +63,7 @@ Public Class ConversionTests
     <Fact>
     Public Sub CodesFromAFileGiveThePdfAndTheConvertedAndErrorLists()
         Dim form As Form1 = Started()
-        Dim codes As String = Path.Combine(NewFolder(), "codes.txt")
-        File.WriteAllText(codes, "ABC123" & vbLf & "abc" & vbLf & "XYZ" & vbLf)
-        form.ComboBoxConvertTo.Text = "Code 39"
-        form.TxtFileToConvert.Text = codes
-        form.TabInput.SelectedIndex = 2
-        form.Button10.PerformClick()
+        ConvertFileOf(form, "ABC123", "abc", "XYZ")
 
         Assert.Single(PageTops(Output(form, ".pdf")))
         Assert.Equal({"ABC123", "XYZ"}, File.ReadAllLines(Output(form, "_converted.txt")))
@@ -71,12 +76,7 @@ Public Class ConversionTests
     <Fact>
     Public Sub AFileOfOnlyRejectedCodesLeavesNoConvertedList()
         Dim form As Form1 = Started()
-        Dim codes As String = Path.Combine(NewFolder(), "codes.txt")
-        File.WriteAllText(codes, "abc" & vbLf & "a(b)\c" & vbLf)
-        form.ComboBoxConvertTo.Text = "Code 39"
-        form.TxtFileToConvert.Text = codes
-        form.TabInput.SelectedIndex = 2
-        form.Button10.PerformClick()
+        ConvertFileOf(form, "abc", "a(b)\c")
 
         Assert.False(File.Exists(Output(form, "_converted.txt")))
         Assert.Equal({"abc", "a(b)\c"}, File.ReadAllLines(Output(form, "_convert_error.txt")))
