@@ -416,7 +416,7 @@ Partial Public Class Form1
         ElseIf (Encoding = "azteccode") Then
             content = GenerateRandomString(7)
         ElseIf (Encoding = "rationalizedCodabar") Then
-            content = GenerateRandomNumericString(7)
+            content = "A" & GenerateRandomNumericString(7) & "B"
         ElseIf (Encoding = "code11") Then
             content = GenerateRandomNumericString(7)
         ElseIf (Encoding = "code2of5") Then
@@ -453,15 +453,15 @@ Partial Public Class Form1
                 content = GenerateRandomString(10)
             End If
         ElseIf (Encoding = "ean13") Then
-            content = GenerateRandomNumericString(13)
+            content = GenerateRandomNumericString(12)
         ElseIf (Encoding = "ean8") Then
-            content = GenerateRandomNumericString(8)
+            content = GenerateRandomNumericString(7)
         ElseIf (Encoding = "ean2") Then
             content = GenerateRandomNumericString(2)
         ElseIf (Encoding = "ean5") Then
             content = GenerateRandomNumericString(5)
         ElseIf (Encoding = "rss14") Then
-            content = "(01)" + GenerateRandomNumericString(14)
+            content = "(01)" + GenerateRandomNumericString(13)
         ElseIf (Encoding = "rsslimited") Then
 
             Dim Value As Int64
@@ -479,11 +479,11 @@ Partial Public Class Form1
             content = GenerateRandomNumericString(14)
         ElseIf (Encoding = "isbn") Then
 
-            ' Bounds 0 to 7 give eight pieces, laid out as "ddd-dddddd-ddd ddddd".
+            ' Bounds 0 to 7 give eight pieces, laid out as "978-d-ddddd-ddd ddddd".
             Dim ISBN_13(7) As String
-            ISBN_13(0) = GenerateRandomNumericString(3)
+            ISBN_13(0) = "978"
             ISBN_13(1) = "-"
-            ISBN_13(2) = GenerateRandomNumericString(1)
+            ISBN_13(2) = GenerateRandomNumericString(1) & "-"
             ISBN_13(3) = GenerateRandomNumericString(5)
             ISBN_13(4) = "-"
             ISBN_13(5) = GenerateRandomNumericString(3)
@@ -529,7 +529,7 @@ Partial Public Class Form1
             Dim hex_upper As String() = {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "A", "B", "C", "D", "E", "F"}
             content = GenerateRandomFromArray(hex_upper, 8, True)
         ElseIf (Encoding = "postnet") Then
-            content = GenerateRandomNumericString(6)
+            content = GenerateRandomNumericString(5)
         ElseIf (Encoding = "qrcode") Then
 
             content = GenerateRandomString(5)
@@ -537,11 +537,11 @@ Partial Public Class Form1
         ElseIf (Encoding = "royalmail") Then
             content = GenerateRandomString(8, True)
         ElseIf (Encoding = "upca") Then
-            content = GenerateRandomNumericString(12)
+            content = GenerateRandomNumericString(11)
         ElseIf (Encoding = "upce") Then
 
-            ' A leading "0" plus 7 digits gives an 8-character value.
-            content = "0" + GenerateRandomNumericString(7)
+            ' A leading "0" plus 6 digits gives a 7-character value.
+            content = "0" + GenerateRandomNumericString(6)
         End If
 
         Return content

@@ -61,6 +61,26 @@ Public Class ConversionTests
     End Sub
 
     <Fact>
+    Public Sub RandomCodesOfTypesWithACheckDigitOrAFixedLayoutAllConvert()
+        Dim form As Form1 = Started()
+        form.TxtNumCodes.Text = "5"
+        form.TabInput.SelectedIndex = 1
+
+        Dim rejected As New List(Of String)
+        For Each type As String In {"EAN-13", "EAN-8", "UPC-A", "UPC-E", "RSS-14", "POSTNET", "Codabar", "ISBN"}
+            form.ComboBoxConvertTo.Text = type
+            form.Button10.PerformClick()
+            Dim codes() As String = form.TxtBoxAutoBarcodesInput.Text.Split({vbCrLf}, StringSplitOptions.None)
+            Assert.Equal(5, codes.Length)
+            If Not codes.SequenceEqual(form.TxtBoxValidCodes.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(code) code.Trim())) Then
+                rejected.Add(type & ": " & form.TxtBoxInvalidCode.Text.Trim())
+            End If
+        Next
+        Assert.Empty(rejected)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub CodesFromAFileGiveThePdfAndTheConvertedAndErrorLists()
         Dim form As Form1 = Started()
         ConvertFileOf(form, "ABC123", "abc", "XYZ")
