@@ -13,6 +13,11 @@ Public Class ConversionTests
             Select(Function(box) Double.Parse(box.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)).ToArray()
     End Function
 
+    ''' <summary>The codes in the Converted Successfully list, a line each.</summary>
+    Private Shared Function ValidCodes(ByVal form As Form1) As IEnumerable(Of String)
+        Return form.TxtBoxValidCodes.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(code) code.Trim())
+    End Function
+
     ''' <summary>Converts the lines given, as Code 39, from a text file on the file tab.</summary>
     Private Shared Sub ConvertFileOf(ByVal form As Form1, ByVal ParamArray lines() As String)
         Dim codes As String = Path.Combine(NewFolder(), "codes.txt")
@@ -55,7 +60,7 @@ Public Class ConversionTests
         Dim codes() As String = form.TxtBoxAutoBarcodesInput.Text.Split({vbCrLf}, StringSplitOptions.None)
         Assert.Equal(3, codes.Length)
         Assert.All(codes, Sub(code) Assert.Matches("^[A-Z0-9]{7}$", code))
-        Assert.Equal(codes, form.TxtBoxValidCodes.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(code) code.Trim()))
+        Assert.Equal(codes, ValidCodes(form))
         Assert.Single(PageTops(Output(form, ".pdf")))
         form.Close()
     End Sub
@@ -72,7 +77,7 @@ Public Class ConversionTests
             form.Button10.PerformClick()
             Dim codes() As String = form.TxtBoxAutoBarcodesInput.Text.Split({vbCrLf}, StringSplitOptions.None)
             Assert.Equal(5, codes.Length)
-            If Not codes.SequenceEqual(form.TxtBoxValidCodes.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(code) code.Trim())) Then
+            If Not codes.SequenceEqual(ValidCodes(form)) Then
                 rejected.Add(type & ": " & form.TxtBoxInvalidCode.Text.Trim())
             End If
         Next
