@@ -348,28 +348,31 @@ Partial Public Class Form1
         temp_validation_file = "\temp_validate_ref.ps"
         ' The same one-time template is reused for every line of the input file.
         ParseBorcodepsFile(temp_validation_file)
-        While Not EOF(fNum) = True
-            val_out = LineInput(fNum)
-            x += 1
+        Try
+            While Not EOF(fNum) = True
+                val_out = LineInput(fNum)
+                x += 1
 
 
-            'Validate individual codes
-            val_out = ValidateBarcodeFromFile(val_out, output_psfile_valid, output_pdf_valid, temp_validation_file, output_cnv_file, output_error_cnv_file)
+                'Validate individual codes
+                val_out = ValidateBarcodeFromFile(val_out, output_psfile_valid, output_pdf_valid, temp_validation_file, output_cnv_file, output_error_cnv_file)
 
 
-            If val_out IsNot Nothing Then
-                ' val_out_arr stays Nothing when no code is accepted. In that case nothing is
-                ' appended and the print file holds only the template.
-                ReDim Preserve val_out_arr(val_read_cnt)
-                val_out_arr(val_read_cnt) = val_out
-                val_read_cnt += 1
-            Else
-                inval_read_cnt += 1
-            End If
-            Me.ToolStripProgressBar1.PerformStep()
+                If val_out IsNot Nothing Then
+                    ' val_out_arr stays Nothing when no code is accepted. In that case nothing is
+                    ' appended and the print file holds only the template.
+                    ReDim Preserve val_out_arr(val_read_cnt)
+                    val_out_arr(val_read_cnt) = val_out
+                    val_read_cnt += 1
+                Else
+                    inval_read_cnt += 1
+                End If
+                Me.ToolStripProgressBar1.PerformStep()
 
-        End While
-        FileClose(fNum)
+            End While
+        Finally
+            FileClose(fNum)
+        End Try
         If val_out_arr IsNot Nothing Then
             AppendBarcodepsFilewithData(val_out_arr, output_psfile)
         End If
@@ -462,8 +465,9 @@ Partial Public Class Form1
     Public Function CleanupValidationFiles(ByVal one_time_parse_file As String, ByVal output_psfile_valid As String, ByVal output_pdf_valid As String)
         'Do some cleanup 'remove the temp file
         My.Computer.FileSystem.DeleteFile(TxtOutputFolder.Text & one_time_parse_file)
-        My.Computer.FileSystem.DeleteFile(TxtOutputFolder.Text & output_psfile_valid)
-        My.Computer.FileSystem.DeleteFile(TxtOutputFolder.Text & output_pdf_valid)
+        ' The validation files are only made when at least one code was checked.
+        If My.Computer.FileSystem.FileExists(TxtOutputFolder.Text & output_psfile_valid) Then My.Computer.FileSystem.DeleteFile(TxtOutputFolder.Text & output_psfile_valid)
+        If My.Computer.FileSystem.FileExists(TxtOutputFolder.Text & output_pdf_valid) Then My.Computer.FileSystem.DeleteFile(TxtOutputFolder.Text & output_pdf_valid)
         Return 1
     End Function
     Public Function ValidateBarcodeIndividual(ByVal input_val As String, ByVal one_time_parse_file As String, ByVal output_psfile_valid As String, ByVal output_pdf_valid As String) As Boolean
@@ -497,7 +501,7 @@ Partial Public Class Form1
         Catch ex As Exception
             fileData = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath & "\barcode.ps")
         End Try
-        fileData = Replace(fileData, vbCr, vbCrLf)
+        fileData = Replace(Replace(fileData, vbCrLf, vbLf), vbCr, vbLf)
         fileData = Replace(fileData, vbLf, vbCrLf)
 
         Dim startPos As Integer

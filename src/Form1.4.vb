@@ -560,7 +560,7 @@ Partial Public Class Form1
 
         Dim Arr = New Random
         ' The string holds 62 characters, so indices run from 0 to 61.
-        Dim ArrChar = "abcdefghighlmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789".ToCharArray()
+        Dim ArrChar = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789".ToCharArray()
         Dim Str = New Text.StringBuilder
 
         ' Do...Loop Until appends before testing, so lenStr must be at least 1; at 0 or below, the
