@@ -45,11 +45,11 @@ Partial Public Class Form1
         Dim result(1) As String
         ' Tab 0 is typed codes, tab 1 is random codes, and tab 2 is codes from a file.
         If TabInput.SelectedIndex = 0 Then
-            GenerateBarcodeFromArray(TxtBoxManBarcodesInput.Text.Split(Environment.NewLine), ps_file, ps_file_valid, pdf_valid)
+            GenerateBarcodeFromArray(TxtBoxManBarcodesInput.Text.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries), ps_file, ps_file_valid, pdf_valid)
         ElseIf TabInput.SelectedIndex = 1 Then
             ClearBoxes()
             TxtBoxAutoBarcodesInput.Text = RandomBarcodeGenerate()
-            GenerateBarcodeFromArray(TxtBoxAutoBarcodesInput.Text.Split(Environment.NewLine), ps_file, ps_file_valid, pdf_valid)
+            GenerateBarcodeFromArray(TxtBoxAutoBarcodesInput.Text.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries), ps_file, ps_file_valid, pdf_valid)
         ElseIf TabInput.SelectedIndex = 2 Then
             result = GenerateBarcodeFromFile(ps_file, ps_file_valid, pdf_valid, convert_file, convert_error_file)
         End If
@@ -424,7 +424,7 @@ Partial Public Class Form1
         TxtBoxValidCodes.Clear()
         TxtBoxInvalidCode.Clear()
 
-        ' Split always returns at least one item, so this branch runs even for empty input.
+        ' Empty input gives no items, and the progress bar is left as it was.
         If input_val.Count > 0 Then
             ToolStripProgressBar1.Minimum = 0
             ToolStripProgressBar1.Maximum = input_val.Count
@@ -592,7 +592,7 @@ Partial Public Class Form1
                 bcode_width = bcode_encoding(i, 1)
                 bcode_height = bcode_encoding(i, 2)
                 bcode_proc_val = bcode_encoding(i, 5)
-                font_size = TxtFontSize.Text.Replace("%", "").Trim
+                font_size = TxtFontSize.Text.Replace("pt", "").Trim
                 bcode_type_val = bcode_encoding(i, 7)
             End If
         Next
@@ -637,7 +637,7 @@ Partial Public Class Form1
         End If
 
         Dim total_encode_width As Decimal = (bcode_width + bcode_extra_width) * scale_y
-        Dim total_encode_height As Decimal = (bcode_height + inc_space_val + bcode_extra_height) * scale_x
+        Dim total_encode_height As Decimal = (bcode_height + bcode_extra_height) * scale_x
 
 
         font_cmd = vbNewLine & "/Helvetica findfont 10 scalefont setfont" & vbNewLine
@@ -663,7 +663,7 @@ Partial Public Class Form1
 
 
         If CheckBoxShowBorder.Checked = True Then
-            textcmd = textcmd & " showborder borderwidth=" & TxtBorderWidth.Text.Replace("pt", "").Trim & " borderleft=" & leftpad_val.ToString & " borderright=" & rightpad_val.ToString & " bordertop=" & toppad_val.ToString & " borderbottom=" & bottompad_val.ToString & " bordercolor=" & border_clr_str
+            textcmd = textcmd & " showborder borderwidth=" & TxtBorderWidth.Text.Replace("pt", "").Trim & " borderleft=" & leftpad_val.ToString(Globalization.CultureInfo.InvariantCulture) & " borderright=" & rightpad_val.ToString(Globalization.CultureInfo.InvariantCulture) & " bordertop=" & toppad_val.ToString(Globalization.CultureInfo.InvariantCulture) & " borderbottom=" & bottompad_val.ToString(Globalization.CultureInfo.InvariantCulture) & " bordercolor=" & border_clr_str
         End If
         textcmd = textcmd & " barcolor=" & bar_color & " backgroundcolor=" & bg_clr
 
@@ -676,7 +676,7 @@ Partial Public Class Form1
 
                 ' Each code is drawn between gsave and grestore, so its moveto and scale do not
                 ' carry over into the position or size of the next code.
-                pdffoldercmd = pdffoldercmd & "gsave" & vbNewLine & current_x.ToString & " " & current_y.ToString & " moveto " & scale_y.ToString & " " & scale_x.ToString & " scale " & "(" & EscapePsString(input_val(i - 1).Replace(Environment.NewLine, "").Trim) & ") (" & textcmd & ") " & bcode_proc_val & vbNewLine & "grestore" & vbNewLine
+                pdffoldercmd = pdffoldercmd & "gsave" & vbNewLine & current_x.ToString(Globalization.CultureInfo.InvariantCulture) & " " & current_y.ToString(Globalization.CultureInfo.InvariantCulture) & " moveto " & scale_y.ToString(Globalization.CultureInfo.InvariantCulture) & " " & scale_x.ToString(Globalization.CultureInfo.InvariantCulture) & " scale " & "(" & EscapePsString(input_val(i - 1).Replace(Environment.NewLine, "").Trim) & ") (" & textcmd & ") " & bcode_proc_val & vbNewLine & "grestore" & vbNewLine
 
                 current_x = current_x + (total_encode_width + space_bw_codes_x)
                 ' Move to a new row when the next code would pass the right margin. When several

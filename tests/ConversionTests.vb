@@ -32,13 +32,13 @@ Public Class ConversionTests
     Public Sub TypedCodesGiveThePdfAndTheValidAndRejectedLists()
         Dim form As Form1 = Started()
         form.ComboBoxConvertTo.Text = "Code 39"
-        form.TxtBoxManBarcodesInput.Text = "ABC123" & Environment.NewLine & "abc"
+        form.TxtBoxManBarcodesInput.Text = "ABC123" & vbCrLf & "abc" & vbCrLf
         form.TabInput.SelectedIndex = 0
         form.Button10.PerformClick()
 
         Assert.Single(PageTops(Output(form, ".pdf")))
-        Assert.Equal("ABC123", form.TxtBoxValidCodes.Text.Trim())
-        Assert.Equal("abc", form.TxtBoxInvalidCode.Text.Trim())
+        Assert.Equal("ABC123" & vbNewLine, form.TxtBoxValidCodes.Text)
+        Assert.Equal("abc" & vbNewLine, form.TxtBoxInvalidCode.Text)
         Assert.True(form.LabelWarning.Visible)
         Assert.Equal("Only A-Z, 0-9, space and - . $ / + %", form.LabelReason.Text)
         Assert.Contains("Number Converted.. 1", form.lblstatus.Text)
@@ -116,9 +116,9 @@ Public Class ConversionTests
         form.ComboBoxConvertTo.Text = "Code 39"
         form.TxtScale.Text = "50"
         form.ChkBoxMultiCodesPerRow.Checked = False
-        ' One code a row: at 50% a 72 pt code with 10 pt of text and 10 pt below takes 46 pt, and
-        ' 7.2 pt between rows, so a page holds 14 rows.
-        form.TxtBoxManBarcodesInput.Text = String.Join(Environment.NewLine, Enumerable.Range(1, 15).Select(Function(i) "CODE" & i))
+        ' One code a row: at 50% a 72 pt code with 10 pt of text below takes 41 pt, and 7.2 pt
+        ' between rows, so a page holds 16 rows.
+        form.TxtBoxManBarcodesInput.Text = String.Join(Environment.NewLine, Enumerable.Range(1, 30).Select(Function(i) "CODE" & i))
         form.TabInput.SelectedIndex = 0
         form.Button10.PerformClick()
 
@@ -126,6 +126,28 @@ Public Class ConversionTests
         Assert.Equal(2, tops.Length)
         Assert.InRange(tops(1), tops(0) - 0.01, tops(0) + 0.01)
         Assert.True(tops(0) <= 792 - 7.2)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OptionsTypedWithTheirUnitsAndADecimalCommaConvert()
+        Dim form As Form1 = Started()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            form.ComboBoxConvertTo.Text = "Code 39"
+            form.TxtFontSize.Text = "12 pt"
+            form.TxtScale.Text = "80"
+            form.CheckBoxShowBorder.Checked = True
+            form.TxtLeftPad.Text = "0,1"""
+            form.TxtBoxManBarcodesInput.Text = "ABC123"
+            form.Button10.PerformClick()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+
+        Assert.Equal({"ABC123"}, ValidCodes(form))
+        Assert.Single(PageTops(Output(form, ".pdf")))
         form.Close()
     End Sub
 
