@@ -428,9 +428,9 @@ Partial Public Class Form1
         ElseIf (Encoding = "code128") Then
 
             ' One of three caret start codes is picked, and 4 digits follow it.
-            Dim code_127_start_idic() As String = {"^103", "^104", "^105"} ' Start Partition
-            Dim coed_128_start_code As String = GenerateRandomFromArray(code_127_start_idic, 1, True)
-            content = coed_128_start_code + GenerateRandomNumericString(4)
+            Dim code_128_start_codes() As String = {"^103", "^104", "^105"} ' Start Partition
+            Dim code_128_start_code As String = GenerateRandomFromArray(code_128_start_codes, 1, True)
+            content = code_128_start_code + GenerateRandomNumericString(4)
 
 
         ElseIf (Encoding = "datamatrix") Then
@@ -494,16 +494,16 @@ Partial Public Class Form1
 
         ElseIf (Encoding = "japanpost") Then
             ' The result is 10 digits, then three single uppercase characters, each after a dash.
-            Dim JasenCode(6) As String
-            JasenCode(0) = GenerateRandomNumericString(10)
-            JasenCode(1) = "-"
-            JasenCode(2) = GenerateRandomString(1, True)
-            JasenCode(3) = "-"
-            JasenCode(4) = GenerateRandomString(1, True)
-            JasenCode(5) = "-"
-            JasenCode(6) = GenerateRandomString(1, True)
+            Dim JapanPostCode(6) As String
+            JapanPostCode(0) = GenerateRandomNumericString(10)
+            JapanPostCode(1) = "-"
+            JapanPostCode(2) = GenerateRandomString(1, True)
+            JapanPostCode(3) = "-"
+            JapanPostCode(4) = GenerateRandomString(1, True)
+            JapanPostCode(5) = "-"
+            JapanPostCode(6) = GenerateRandomString(1, True)
 
-            content = String.Concat(JasenCode)
+            content = String.Concat(JapanPostCode)
 
         ElseIf (Encoding = "kix") Then
 
@@ -558,7 +558,6 @@ Partial Public Class Form1
 
     Public Function GenerateRandomString(ByRef lenStr As Integer, Optional ByVal upper As Boolean = False) As String
 
-        Dim Arr = New Random
         ' The string holds 62 characters, so indices run from 0 to 61.
         Dim ArrChar = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789".ToCharArray()
         Dim Str = New Text.StringBuilder
