@@ -98,7 +98,7 @@ Partial Public Class Form1
         LAST_OUTPUT_FILE = TxtOutputFolder.Text
         OpenPDF.Visible = True
         ' The print file is converted to PDF and then deleted, so only the PDF remains.
-        Dim passed As Boolean = gsapi.ConvertFile_mike(TxtOutputFolder.Text & ps_file, TxtOutputFolder.Text & pdf_file)
+        gsapi.ConvertFile_mike(TxtOutputFolder.Text & ps_file, TxtOutputFolder.Text & pdf_file)
         ToolStripProgressBar1.Value = 0
 
         'do some cleanup 'remove the temp file
@@ -310,12 +310,7 @@ Partial Public Class Form1
         'Read File and for each code call these routines and publish it 
 
 
-        Dim current_file_path As String
-
-        Dim temp_val As String = TxtFileToConvert.Text
         Dim result(1) As String
-        current_file_path = temp_val.Substring(0, InStrRev(temp_val, "\").ToString)
-        temp_val = temp_val.Substring(InStrRev(temp_val, "\").ToString)
 
         Dim fNum As Integer = FreeFile()
         FileOpen(fNum, TxtFileToConvert.Text, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
@@ -325,7 +320,6 @@ Partial Public Class Form1
         Dim val_out_arr() As String
         Dim val_read_cnt As Integer = 0
         Dim inval_read_cnt As Integer = 0
-        Dim x As Integer = 0
         Dim temp_validation_file As String
 
         ' Both code lists are emptied first because ValidateBarcodeFromFile appends one line per
@@ -351,7 +345,6 @@ Partial Public Class Form1
         Try
             While Not EOF(fNum) = True
                 val_out = LineInput(fNum)
-                x += 1
 
 
                 'Validate individual codes
@@ -478,8 +471,7 @@ Partial Public Class Form1
         CopypsFile(output_psfile_valid, one_time_parse_file)
         temp_val_arr(0) = input_val
         AppendBarcodepsFilewithData(temp_val_arr, output_psfile_valid)
-        Dim passed As Boolean = gsapi.ConvertFile_mike(TxtOutputFolder.Text & output_psfile_valid, TxtOutputFolder.Text & output_pdf_valid)
-        Return passed
+        Return gsapi.ConvertFile_mike(TxtOutputFolder.Text & output_psfile_valid, TxtOutputFolder.Text & output_pdf_valid)
     End Function
     Public Function CopypsFile(ByVal output_file As String, ByVal input_file As String)
         Dim existingFileData As String
@@ -534,24 +526,18 @@ Partial Public Class Form1
         'Required values are fetched from the selected combo box
 
         Dim font_size As Decimal
-        Dim pad_value As Decimal
-        Dim font_style As String
-        Dim text_alignment As String
         Dim text_offsety As Decimal
         Dim bar_color As String
-        Dim inc_txt_bool As Boolean
         Dim inc_space_val As Decimal
         Dim show_boder_bool As Boolean
         Dim border_width_val As Decimal
         Dim border_clr_str As String
-        Dim show_chksum_bool As Boolean
         Dim txt_clr_str As String
         Dim bg_clr As String
         Dim leftpad_val As Decimal
         Dim rightpad_val As Decimal
         Dim toppad_val As Decimal
         Dim bottompad_val As Decimal
-        Dim xcntrlchr As String
         Dim font_cmd As String
         ' The page is 612 x 792 in PostScript units of 1/72 inch, which is 8.5 x 11 inches.
         Dim page_width As Decimal = 612
@@ -599,12 +585,9 @@ Partial Public Class Form1
 
 
         text_offsety = TxtFntTopOfset.Text.Replace("pt", "").Trim
-        font_style = CmbFontStyle.Text
         ' The vertical room kept for the human-readable text is the font size plus its offset. For
         ' example, 10 + 2 = 12.
         inc_space_val = font_size + text_offsety
-        text_alignment = CmbTxtAlign.Text
-        inc_txt_bool = ChkBoxInclChkDiginText.Checked
         show_boder_bool = CheckBoxShowBorder.Checked
         border_width_val = 0
         leftpad_val = 0
