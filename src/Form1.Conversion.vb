@@ -16,7 +16,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub OpenPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenPDF.Click
-        Shell("Explorer """ & LAST_OUTPUT_FILE & """", AppWinStyle.NormalFocus)
+        Shell("Explorer """ & LAST_OUTPUT_FOLDER & """", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
@@ -95,7 +95,7 @@ Partial Public Class Form1
             DisplayEncodingRulesfromType(ComboBoxConvertTo.Text)
         End If
         ' The folder, not the PDF, is what OpenPDF later opens in Explorer.
-        LAST_OUTPUT_FILE = TxtOutputFolder.Text
+        LAST_OUTPUT_FOLDER = TxtOutputFolder.Text
         OpenPDF.Visible = True
         ' The print file is converted to PDF and then deleted, so only the PDF remains.
         gsapi.ConvertFile_mike(TxtOutputFolder.Text & ps_file, TxtOutputFolder.Text & pdf_file)
@@ -519,7 +519,7 @@ Partial Public Class Form1
         Return 1
     End Function
     Public Function AppendBarcodepsFilewithData(ByVal input_val() As String, ByVal output_file As String)
-        Dim pdffoldercmd As String = ""
+        Dim ps_commands As String = ""
         Dim bcode_type_val As String
         Dim bcode_proc_val As String
 
@@ -529,7 +529,7 @@ Partial Public Class Form1
         Dim text_offsety As Decimal
         Dim bar_color As String
         Dim inc_space_val As Decimal
-        Dim show_boder_bool As Boolean
+        Dim show_border_bool As Boolean
         Dim border_width_val As Decimal
         Dim border_clr_str As String
         Dim txt_clr_str As String
@@ -588,13 +588,13 @@ Partial Public Class Form1
         ' The vertical room kept for the human-readable text is the font size plus its offset. For
         ' example, 10 + 2 = 12.
         inc_space_val = font_size + text_offsety
-        show_boder_bool = CheckBoxShowBorder.Checked
+        show_border_bool = CheckBoxShowBorder.Checked
         border_width_val = 0
         leftpad_val = 0
         rightpad_val = 0
         toppad_val = 0
         bottompad_val = 0
-        If show_boder_bool = True Then
+        If show_border_bool = True Then
             border_width_val = CustomPointstoPixel(TxtBorderWidth.Text.Replace("pt", "").Trim)
             leftpad_val = InchtoPixel(TxtLeftPad.Text.Replace(Chr(34), "").Trim)
             rightpad_val = InchtoPixel(TxtRightPad.Text.Replace(Chr(34), "").Trim)
@@ -619,12 +619,12 @@ Partial Public Class Form1
             bcode_extra_height = 2 * border_width_val + toppad_val + inc_space_val
         End If
 
-        Dim total_encode_width As Decimal = (bcode_width + bcode_extra_width) * scale_y
-        Dim total_encode_height As Decimal = (bcode_height + bcode_extra_height) * scale_x
+        Dim total_encode_width As Decimal = (bcode_width + bcode_extra_width) * scale_x
+        Dim total_encode_height As Decimal = (bcode_height + bcode_extra_height) * scale_y
 
 
         font_cmd = vbNewLine & "/Helvetica findfont 10 scalefont setfont" & vbNewLine
-        pdffoldercmd = pdffoldercmd & font_cmd
+        ps_commands = ps_commands & font_cmd
 
 
         Dim current_x As Decimal = 0 + l_margin
@@ -659,7 +659,7 @@ Partial Public Class Form1
 
                 ' Each code is drawn between gsave and grestore, so its moveto and scale do not
                 ' carry over into the position or size of the next code.
-                pdffoldercmd = pdffoldercmd & "gsave" & vbNewLine & current_x.ToString(Globalization.CultureInfo.InvariantCulture) & " " & current_y.ToString(Globalization.CultureInfo.InvariantCulture) & " moveto " & scale_y.ToString(Globalization.CultureInfo.InvariantCulture) & " " & scale_x.ToString(Globalization.CultureInfo.InvariantCulture) & " scale " & "(" & EscapePsString(input_val(i - 1).Replace(Environment.NewLine, "").Trim) & ") (" & textcmd & ") " & bcode_proc_val & vbNewLine & "grestore" & vbNewLine
+                ps_commands = ps_commands & "gsave" & vbNewLine & current_x.ToString(Globalization.CultureInfo.InvariantCulture) & " " & current_y.ToString(Globalization.CultureInfo.InvariantCulture) & " moveto " & scale_x.ToString(Globalization.CultureInfo.InvariantCulture) & " " & scale_y.ToString(Globalization.CultureInfo.InvariantCulture) & " scale " & "(" & EscapePsString(input_val(i - 1).Replace(Environment.NewLine, "").Trim) & ") (" & textcmd & ") " & bcode_proc_val & vbNewLine & "grestore" & vbNewLine
 
                 current_x = current_x + (total_encode_width + space_bw_codes_x)
                 ' Move to a new row when the next code would pass the right margin. When several
@@ -678,16 +678,16 @@ Partial Public Class Form1
                     current_y = page_height - t_margin - total_encode_height
                     If (i < selected_code_length) Then
 
-                        pdffoldercmd = pdffoldercmd & "showpage()" & vbNewLine & font_cmd
+                        ps_commands = ps_commands & "showpage()" & vbNewLine & font_cmd
                     End If
                 End If
 
             Next
         End If
 
-        pdffoldercmd = pdffoldercmd & "showpage()" & vbNewLine
+        ps_commands = ps_commands & "showpage()" & vbNewLine
 
-        My.Computer.FileSystem.WriteAllText(TxtOutputFolder.Text & output_file, pdffoldercmd, True, System.Text.Encoding.ASCII)
+        My.Computer.FileSystem.WriteAllText(TxtOutputFolder.Text & output_file, ps_commands, True, System.Text.Encoding.ASCII)
 
 
 

@@ -92,9 +92,9 @@ Partial Public Class Form1
     Dim bcode_encoding(,) As String
     ''' <summary>
     ''' Dim at class level declares a Private field, so this and the following Dim fields are as
-    ''' hidden as the Private ones above. LAST_OUTPUT_FILE is Nothing until it is set.
+    ''' hidden as the Private ones above. LAST_OUTPUT_FOLDER is Nothing until it is set.
     ''' </summary>
-    Dim LAST_OUTPUT_FILE As String
+    Dim LAST_OUTPUT_FOLDER As String
     ''' <summary>
     ''' Both widths are 0 until assigned, so any code that reads them earlier gets zero.
     ''' </summary>
